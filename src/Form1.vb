@@ -9,10 +9,13 @@ Imports System.IO
 Public Class Form1
 
     ''' <summary>
-    ''' Win32 Sleep blocks the calling thread for the given number of milliseconds. Every call here
-    ''' runs on the UI thread, so the window freezes for that time.
+    ''' Sleep blocks the calling thread for the given number of milliseconds through the
+    ''' framework's Thread.Sleep. Every call here runs on the UI thread, so the window freezes for
+    ''' that time.
     ''' </summary>
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
+    Private Sub Sleep(ByVal dwMilliseconds As Integer)
+        System.Threading.Thread.Sleep(dwMilliseconds)
+    End Sub
     Dim M As NumberOnlyTextbox
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The save folder persists between runs because Browse_Click saves InstallDir.
