@@ -41,14 +41,12 @@ Public Class Form1
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim extensioncheck() As String = e.Data.GetData(DataFormats.FileDrop)
             Dim myFileInfo As IO.FileInfo
-            ' Only the first dropped path decides whether the whole drop is taken. The rest are
-            ' added whatever their extension.
+            ' The whole drop is taken only when every dropped path ends in .cod, in any case.
             myFileInfo = New IO.FileInfo(extensioncheck(0))
             Dim myExtension As String
             myExtension = myFileInfo.Extension
 
-            ' This is a case-sensitive match, so a file ending in ".COD" is refused.
-            If myExtension = ".cod" Then
+            If Array.TrueForAll(extensioncheck, Function(p) LCase(IO.Path.GetExtension(p)) = ".cod") Then
 
                 e.Effect = DragDropEffects.All
 
@@ -99,15 +97,15 @@ Public Class Form1
             .ShowNewFolderButton = False
             .Description = "Select where to save your files:"
         End With
-        ' Cancelling does not keep the old folder. The else branch replaces it with the process's
-        ' current directory.
+        ' Cancelling keeps the old folder. Only when none is saved yet does the process's current
+        ' directory take its place.
         Dim result As DialogResult = Me.FolderBrowserDialog1.ShowDialog
 
         If (result = DialogResult.OK) Then
             TextBox1.Text = Me.FolderBrowserDialog1.SelectedPath
             My.Settings.InstallDir = Me.FolderBrowserDialog1.SelectedPath
             Dim selected As String = Me.FolderBrowserDialog1.SelectedPath
-        Else
+        ElseIf My.Settings.InstallDir = "" Then
             TextBox1.Text = My.Computer.FileSystem.CurrentDirectory
             My.Settings.InstallDir = My.Computer.FileSystem.CurrentDirectory
             Dim selected As String = My.Computer.FileSystem.CurrentDirectory
@@ -197,9 +195,9 @@ Public Class Form1
 
             MsgBox("Please fix all labels in red.")
 
-        ElseIf File.Exists(My.Settings.InstallDir & "\" & FileText.Text & ".jad") Then
-            ' An existing .jad stops every output type here, including .alx and .bat only.
-            FileText.ForeColor = Color.Red
+        ElseIf FileType.SelectedItem Is "OTA (.jad)" AndAlso File.Exists(My.Settings.InstallDir & "\" & FileText.Text & ".jad") Then
+            ' An existing .jad stops the OTA type here. The other types check their own files below.
+            FileName.ForeColor = Color.Red
 
             MsgBox("Your " & FileText.Text & " already exists. Please delete it or choose another file name.")
 
@@ -272,16 +270,16 @@ Public Class Form1
                     ' ----------------- '
                     ' CREATE .HTACCESS	'
 
-                    If (IO.File.Exists(".htaccess")) Then
+                    If (IO.File.Exists(My.Settings.InstallDir & "\.htaccess")) Then
 
                     Else
-                        ' The relative ".htaccess" path puts the file in the process's current
-                        ' directory, not in InstallDir. It is written only when none exists there.
+                        ' The .htaccess goes beside the .jad in InstallDir, only when none exists
+                        ' there.
                         ToolStripStatusLabel1.Text = "Creating .htaccess file for your OTA..."
                         Dim objStreamWriter2 As StreamWriter
 
                         'Create a new file
-                        objStreamWriter2 = New StreamWriter(".htaccess")
+                        objStreamWriter2 = New StreamWriter(My.Settings.InstallDir & "\.htaccess")
 
                         'Write to the file
 
@@ -332,12 +330,12 @@ Public Class Form1
                     'Write to the file
                     objStreamWriter3.WriteLine("<loader version=" & Chr(34) & "1.0" & Chr(34) & ">")
                     ' The application name is used both as the id attribute and as the name
-                    ' element.
-                    objStreamWriter3.WriteLine(vbTab & "<application id=" & Chr(34) & AppText.Text & Chr(34) & ">")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<name>" & AppText.Text & "</name>")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<description>" & Description.Text & "</description>")
+                    ' element. Escape keeps an &, < or quote in the text from breaking the XML.
+                    objStreamWriter3.WriteLine(vbTab & "<application id=" & Chr(34) & Security.SecurityElement.Escape(AppText.Text) & Chr(34) & ">")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<name>" & Security.SecurityElement.Escape(AppText.Text) & "</name>")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<description>" & Security.SecurityElement.Escape(Description.Text) & "</description>")
                     objStreamWriter3.WriteLine(vbTab & vbTab & "<version>" & VersionText.Text & "</version>")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<vendor>" & VendorText.Text & "</vendor>")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<vendor>" & Security.SecurityElement.Escape(VendorText.Text) & "</vendor>")
                     objStreamWriter3.WriteLine(vbTab & vbTab & "<fileset Java=" & Chr(34) & "1.0" & Chr(34) & ">")
 
                     ' The checkbox chooses the directory value in the .alx: "Java" when ticked,
@@ -385,7 +383,11 @@ Public Class Form1
                 Else
                     ' This runs before the .bat check, so a missing JavaLoader.exe is fetched into
                     ' InstallDir even when no batch file is written.
-                    My.Computer.Network.DownloadFile("https://www.app-site.example/JavaLoader.exe", My.Settings.InstallDir & "\JavaLoader.exe")
+                    Try
+                        My.Computer.Network.DownloadFile("https://www.app-site.example/JavaLoader.exe", My.Settings.InstallDir & "\JavaLoader.exe")
+                    Catch ex As Exception
+                        MsgBox("JavaLoader.exe could not be downloaded")
+                    End Try
 
                 End If
 
@@ -415,11 +417,11 @@ Public Class Form1
                     Next
 
                     objStreamWriter.Close()
-                End If
 
-                ToolStripStatusLabel1.Text = FileText.Text & ".bat made, place in JavaLoader folder with .cods and launch..."
-                MsgBox(".bat written, place in JavaLoader.exe folder with .cods and launch...")
-                Me.UseWaitCursor = False
+                    ToolStripStatusLabel1.Text = FileText.Text & ".bat made, place in JavaLoader folder with .cods and launch..."
+                    MsgBox(".bat written, place in JavaLoader.exe folder with .cods and launch...")
+                    Me.UseWaitCursor = False
+                End If
             End If
 
             ' END OF BAT
@@ -428,6 +430,7 @@ Public Class Form1
                 AppName.ForeColor = Color.Black
                 Version.ForeColor = Color.Black
                 Vendor.ForeColor = Color.Black
+                FileName.ForeColor = Color.Black
 
                 ' In "All", the .jad, .alx and .bat each check their own file. An existing file
                 ' skips only its own part, and the others are still written.
@@ -468,7 +471,7 @@ Public Class Form1
                     ' ----------------- '
                     ' CREATE .HTACCESS	'
 
-                    If (IO.File.Exists(".htaccess")) Then
+                    If (IO.File.Exists(My.Settings.InstallDir & "\.htaccess")) Then
 
                         '	CREATE .HTACCESS	'
                         ' ----------------- '
@@ -478,7 +481,7 @@ Public Class Form1
                         Dim objStreamWriter2 As StreamWriter
 
                         'Create a new file
-                        objStreamWriter2 = New StreamWriter(".htaccess")
+                        objStreamWriter2 = New StreamWriter(My.Settings.InstallDir & "\.htaccess")
 
                         'Write to the file
 
@@ -508,11 +511,11 @@ Public Class Form1
 
                     'Write to the file
                     objStreamWriter3.WriteLine("<loader version=" & Chr(34) & "1.0" & Chr(34) & ">")
-                    objStreamWriter3.WriteLine(vbTab & "<application id=" & Chr(34) & AppText.Text & Chr(34) & ">")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<name>" & AppText.Text & "</name>")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<description>" & Description.Text & "</description>")
+                    objStreamWriter3.WriteLine(vbTab & "<application id=" & Chr(34) & Security.SecurityElement.Escape(AppText.Text) & Chr(34) & ">")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<name>" & Security.SecurityElement.Escape(AppText.Text) & "</name>")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<description>" & Security.SecurityElement.Escape(Description.Text) & "</description>")
                     objStreamWriter3.WriteLine(vbTab & vbTab & "<version>" & VersionText.Text & "</version>")
-                    objStreamWriter3.WriteLine(vbTab & vbTab & "<vendor>" & VendorText.Text & "</vendor>")
+                    objStreamWriter3.WriteLine(vbTab & vbTab & "<vendor>" & Security.SecurityElement.Escape(VendorText.Text) & "</vendor>")
                     objStreamWriter3.WriteLine(vbTab & vbTab & "<fileset Java=" & Chr(34) & "1.0" & Chr(34) & ">")
 
                     If JavaBox.Checked Then
@@ -549,7 +552,11 @@ Public Class Form1
 
                     If (IO.File.Exists(My.Settings.InstallDir & "\JavaLoader.exe")) Then
                     Else
-                        My.Computer.Network.DownloadFile("https://www.app-site.example/JavaLoader.exe", My.Settings.InstallDir & "\JavaLoader.exe")
+                        Try
+                            My.Computer.Network.DownloadFile("https://www.app-site.example/JavaLoader.exe", My.Settings.InstallDir & "\JavaLoader.exe")
+                        Catch ex As Exception
+                            MsgBox("JavaLoader.exe could not be downloaded")
+                        End Try
 
                     End If
 
@@ -663,22 +670,22 @@ Public Class Form1
 
         ' The old copy is deleted first because DownloadFile without the overwrite argument fails
         ' when the target file already exists.
-        If (IO.File.Exists(My.Settings.InstallDir & "\caj.txt")) Then
-            File.Delete(My.Settings.InstallDir & "\caj.txt")
-            ' DownloadFile is a blocking call on the UI thread. A failure here is outside the Try
-            ' below.
-            My.Computer.Network.DownloadFile("http://www.app-site.example/caj.txt", My.Settings.InstallDir & "\caj.txt")
-
-            Sleep(2000)
-
-        Else
-            My.Computer.Network.DownloadFile("http://www.app-site.example/caj.txt", My.Settings.InstallDir & "\caj.txt")
-
-            Sleep(2000)
-
-        End If
-
         Try
+            If (IO.File.Exists(My.Settings.InstallDir & "\caj.txt")) Then
+                File.Delete(My.Settings.InstallDir & "\caj.txt")
+                ' DownloadFile is a blocking call on the UI thread. A failure here ends in the Catch
+                ' below.
+                My.Computer.Network.DownloadFile("http://www.app-site.example/caj.txt", My.Settings.InstallDir & "\caj.txt")
+
+                Sleep(2000)
+
+            Else
+                My.Computer.Network.DownloadFile("http://www.app-site.example/caj.txt", My.Settings.InstallDir & "\caj.txt")
+
+                Sleep(2000)
+
+            End If
+
             Using sr As StreamReader = New StreamReader(My.Settings.InstallDir & "\caj.txt")
 
                 Dim line As String
@@ -717,7 +724,8 @@ Public Class Form1
             End Using
         Catch ex As Exception
 
-            ' Any failure to open or read caj.txt ends here. The file is still deleted below.
+            ' Any failure to download, open or read caj.txt ends here. The file is still deleted
+            ' below.
             MsgBox("The version could not be read")
         End Try
 

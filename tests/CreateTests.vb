@@ -66,10 +66,11 @@ Public Class CreateTests
     End Sub
 
     <Fact>
-    Public Sub AlxListsTheFilesInTheJavaDirectory()
+    Public Sub AlxListsTheFilesInTheJavaDirectoryBesideAnExistingJad()
         Dim folder As String = Nothing
         Dim f = Filled(folder, "Desktop (.alx)")
         f.JavaBox.Checked = True
+        IO.File.WriteAllText(Path.Combine(folder, "myapp.jad"), "older")
         Assert.Equal({"Your myapp.alx is ready to go!"}, Answer(Sub() f.Create.PerformClick()))
         Assert.Equal(Alx, Lines(folder, "myapp.alx"))
         f.Close()
@@ -96,6 +97,7 @@ Public Class CreateTests
         Assert.Equal(Jad, Lines(folder, "myapp.jad"))
         Assert.Equal("older|", Lines(folder, "myapp.alx"))
         Assert.Equal(Bat, Lines(folder, "myapp.bat"))
+        Assert.Equal({"myapp.jad already exists, delete or rename it!", "myapp.alx already exists, delete or rename it!", ".bat already exists, delete or rename it!", "Your myapp's .alx, .bat, and .jad are ready to go!"}, Answer(Sub() f.Create.PerformClick()))
         f.Close()
     End Sub
 

@@ -10,7 +10,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub BrowseSavesTheChosenFolderAndCancelTakesTheCurrentDirectory()
+    Public Sub BrowseSavesTheChosenFolderAndCancelKeepsIt()
         Dim folder As String = Nothing
         Dim f = Open(folder)
         Dim chosen = NewFolder(), other = NewFolder()
@@ -26,8 +26,8 @@ Public Class StartTests
         Environment.CurrentDirectory = chosen
         Answer(Sub() f.Browse.PerformClick(), "Cancel", Sub() Environment.CurrentDirectory = other)
         settings.Reload()
-        Assert.Equal(other, settings.InstallDir)
-        Assert.Equal(other, f.TextBox1.Text)
+        Assert.Equal(chosen, settings.InstallDir)
+        Assert.Equal(chosen, f.TextBox1.Text)
         f.Close()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class WebSiteTests
     Private Shared ReadOnly Site As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(WebSiteTests).Assembly.Location), "..", "..", "..", "..", "stubs", "app-site"))
 
     <Fact>
-    Public Sub CheckForUpdatesSaysLatestForTheSameVersionAndAsksOtherwise()
+    Public Sub CheckForUpdatesSaysLatestForTheSameVersionAsksOtherwiseAndReportsAFailedDownload()
         Dim folder As String = Nothing
         Dim f = Open(folder)
         Assert.Equal({"You have the latest version of Create-A-JAD"}, Answer(Sub() f.UpdateBox.PerformClick()))
@@ -17,6 +17,8 @@ Public Class WebSiteTests
         Try
             IO.File.WriteAllText(Path.Combine(Site, "caj.txt"), "1.4" & vbLf)
             Assert.Equal({"You do not have the latest version of Create-A-JAD. Would you like to download it?"}, Answer(Sub() f.UpdateBox.PerformClick(), "No"))
+            IO.File.Delete(Path.Combine(Site, "caj.txt"))
+            Assert.Equal({"The version could not be read"}, Answer(Sub() f.UpdateBox.PerformClick()))
         Finally
             IO.File.WriteAllText(Path.Combine(Site, "caj.txt"), offered)
         End Try
