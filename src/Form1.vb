@@ -16,27 +16,27 @@ Public Class Form1
     Private Sub Sleep(ByVal dwMilliseconds As Integer)
         System.Threading.Thread.Sleep(dwMilliseconds)
     End Sub
-    Dim M As NumberOnlyTextbox
+    Dim VersionFilter As NumberOnlyTextbox
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The save folder persists between runs because Browse_Click saves InstallDir.
         TextBox1.Text = My.Settings.InstallDir
-        M = New NumberOnlyTextbox(VersionText, True, True, AddressOf M_OnKeyDown)
+        VersionFilter = New NumberOnlyTextbox(VersionText, True, True, AddressOf VersionText_KeyDown)
     End Sub
-    Private Sub M_OnKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub VersionText_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Console.WriteLine(CInt(e.KeyCode))
         ' From the first key in VersionText on, Enter presses Create. Nothing sets AcceptButton
         ' back.
         Me.AcceptButton = Me.Create
     End Sub
 
-    Private Sub ListBox1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileBox.DragEnter
+    Private Sub FileBox_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileBox.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Any file drop is accepted here. The .cod filter is applied in DragDrop.
             e.Effect = DragDropEffects.All
         End If
     End Sub
 
-    Private Sub ListBox1_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileBox.DragDrop
+    Private Sub FileBox_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileBox.DragDrop
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim extensioncheck() As String = e.Data.GetData(DataFormats.FileDrop)
@@ -587,7 +587,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAll.Click
+    Private Sub ClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAll.Click
         ' The three list boxes are always cleared together, so their indexes stay aligned.
         AppText.Text = ""
         VersionText.Text = ""
@@ -599,7 +599,7 @@ Public Class Form1
         ALXBox.Items.Clear()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clear.Click
+    Private Sub Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clear.Click
         If NameBox.Checked Then
             AppText.Text = ""
         End If
@@ -652,7 +652,7 @@ Public Class Form1
     End Sub
 
     'IS THE PROGRAM ON TOP CHECKBOX TICKED            '
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnTop.CheckedChanged
+    Private Sub OnTop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnTop.CheckedChanged
         ' TopMost follows the checkbox both ways.
         If OnTop.Checked Then
             Me.TopMost = True
