@@ -40,12 +40,7 @@ Public Class Form1
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim extensioncheck() As String = e.Data.GetData(DataFormats.FileDrop)
-            Dim myFileInfo As IO.FileInfo
             ' The whole drop is taken only when every dropped path ends in .cod, in any case.
-            myFileInfo = New IO.FileInfo(extensioncheck(0))
-            Dim myExtension As String
-            myExtension = myFileInfo.Extension
-
             If Array.TrueForAll(extensioncheck, Function(p) LCase(IO.Path.GetExtension(p)) = ".cod") Then
 
                 e.Effect = DragDropEffects.All
@@ -104,13 +99,10 @@ Public Class Form1
         If (result = DialogResult.OK) Then
             TextBox1.Text = Me.FolderBrowserDialog1.SelectedPath
             My.Settings.InstallDir = Me.FolderBrowserDialog1.SelectedPath
-            Dim selected As String = Me.FolderBrowserDialog1.SelectedPath
         ElseIf My.Settings.InstallDir = "" Then
             TextBox1.Text = My.Computer.FileSystem.CurrentDirectory
             My.Settings.InstallDir = My.Computer.FileSystem.CurrentDirectory
-            Dim selected As String = My.Computer.FileSystem.CurrentDirectory
         End If
-        TextBox1.ToString()
         TextBox1.Text = My.Settings.InstallDir
         ' Save makes the folder survive a restart, where Form1_Load reads it back.
         My.Settings.Save()
